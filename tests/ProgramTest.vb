@@ -1,0 +1,85 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Each test runs the program in a working folder of its own, holding the data files of the build
+''' output and an empty library Recipes, with a new main window; the program's forms are default
+''' instances, so the tests run one at a time.
+''' </summary>
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Protected ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "cookbook_" & Guid.NewGuid().ToString("N"))
+    Friend ReadOnly Property Forms As Global.Cook_Book_Pro.My.MyProject.MyForms = Global.Cook_Book_Pro.My.MyProject.Forms
+    Protected ReadOnly Property Main As FCB = Forms.FCB
+
+    Protected Sub New()
+        IO.Directory.CreateDirectory(IO.Path.Combine(folder, "Recipes"))
+        For Each data_file In {"config.dll", "langs.dll", "layout.html"}
+            Dim source As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, data_file)
+            If IO.File.Exists(source) Then IO.File.Copy(source, IO.Path.Combine(folder, data_file))
+        Next
+        Environment.CurrentDirectory = folder
+    End Sub
+
+    ''' <summary>Shows the main window, as the start does, with this config file when one is given.</summary>
+    Protected Function Start(Optional ByVal config As String = Nothing) As FCB
+        If config IsNot Nothing Then IO.File.WriteAllText("config.dll", config)
+        Main.Show()
+        Application.DoEvents()
+        Return Main
+    End Function
+
+    ''' <summary>Writes Recipes\name\name.txt with these lines.</summary>
+    Protected Sub AddRecipe(ByVal name As String, ParamArray lines As String())
+        IO.Directory.CreateDirectory(IO.Path.Combine(folder, "Recipes", name))
+        IO.File.WriteAllLines(IO.Path.Combine(folder, "Recipes", name, name & ".txt"), lines)
+    End Sub
+
+    Protected Function RecipeText(ByVal name As String) As String
+        Return IO.File.ReadAllText(IO.Path.Combine(folder, "Recipes", name, name & ".txt"))
+    End Function
+
+    ''' <summary>Raises a control's event through its protected On... method, as a user's input does.</summary>
+    Protected Shared Sub Fire(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
+        Application.DoEvents()
+    End Sub
+
+    Protected Sub PressKey(ByVal box As Control, ByVal key As Char)
+        Fire(box, "OnKeyPress", New KeyPressEventArgs(key))
+    End Sub
+
+    ''' <summary>
+    ''' Clicks the button of this text in the next message box, from a timer that ticks in the box's
+    ''' own loop, and returns the box's text.
+    ''' </summary>
+    Protected Function Answering(ByVal button As String, ByVal action As Action) As String
+        Dim shown As String = Nothing
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                For Each box As Form In Application.OpenForms
+                    If box.GetType().Name.Contains("MessageBox") Then
+                        timer.Stop()
+                        shown = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(box)
+                        box.Controls.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
+                        Exit For
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        action()
+        timer.Dispose()
+        Return shown
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Forms.new_recipe_form = Nothing
+        Forms.Rename_box = Nothing
+        Forms.About_Form = Nothing
+        Forms.img_preview = Nothing
+        Forms.FCB = Nothing
+        Environment.CurrentDirectory = IO.Path.GetTempPath()
+        IO.Directory.Delete(folder, True)
+    End Sub
+End Class
