@@ -544,7 +544,7 @@ Public Class FCB
 
     ' Right_click menu of Recipes_list
     Private Sub add_to_collection_menu_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles add_to_collection_menu_btn.Click
-
+        collection_list.add(selected_recipe.name)
     End Sub
 
     ''' <summary>
@@ -699,7 +699,11 @@ Public Class FCB
     ''' </summary>
     Sub update_collection_mode_gui(ByVal b As Boolean)
         collection_mode = Not b
+        ' The list has no check boxes in Tile view, so collection mode shows it as Matrix, and
+        ' leaving collection mode brings back the chosen view.
+        If Not b And Recipes_list.View = View.Tile Then Recipes_list.View = View.LargeIcon
         Recipes_list.CheckBoxes = Not b
+        If b Then check_view()
         Recipes_list.MultiSelect = Not b
         save_collection_tool_btn.Visible = Not b
         TSL10.Visible = Not b

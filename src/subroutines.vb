@@ -327,7 +327,7 @@ Public Module subroutines
     Function add_any_pictue_recipe(ByVal recipe_name As String, Optional ByRef img_full_path As String = "") As Image
         Dim recipe_path As String = FCB.current_library_path & "\" & recipe_name
         For Each file_name As String In My.Computer.FileSystem.GetFiles(recipe_path)
-            Dim img_name As String = file_name.Substring(InStrRev(file_name, "\"))
+            Dim img_name As String = file_name.Substring(InStrRev(file_name, IO.Path.DirectorySeparatorChar))
             ' The first file in GetFiles order whose lower-cased name contains any image_types
             ' entry anywhere is used, so those entries must be lower case.
             For Each ext_type In FCB.image_types
@@ -372,7 +372,7 @@ Public Module subroutines
             For Each recipe_name As String In My.Computer.FileSystem.GetDirectories(FCB.current_library_path)
                 ' The folder name is the recipe name, used as both the image key and the list
                 ' text.
-                img_name = recipe_name.Substring(InStrRev(recipe_name, "\"))
+                img_name = recipe_name.Substring(InStrRev(recipe_name, IO.Path.DirectorySeparatorChar))
                 FCB.ImageList.Images.Add(img_name, add_any_pictue_recipe(img_name))
                 recipe_images_count += 1
                 FCB.Recipes_list.Items.Add(img_name, FCB.ImageList.Images.Keys(recipe_images_count))
@@ -560,7 +560,7 @@ Public Module subroutines
             FCB.Recipes_list.Items.Clear()
             FCB.ImageList.Images.Add("no image", My.Resources.food5)
             For Each directory_name In My.Computer.FileSystem.GetDirectories(FCB.current_library_path)
-                recipe_name = directory_name.Substring(InStrRev(directory_name, "\"))
+                recipe_name = directory_name.Substring(InStrRev(directory_name, IO.Path.DirectorySeparatorChar))
                 If read_file(text_data, FCB.current_library_path & "\" & recipe_name & "\" & recipe_name & ".txt") Then
                     status = get_info("False", text_data, field_name & "=")
                     catogory_list = get_info("", text_data, "categories=")
@@ -689,8 +689,10 @@ Public Module subroutines
                     My.Computer.FileSystem.CopyFile(recipe_cover_full_path, temp_folder_path & "\cover", True)
                 Else
                     ' Without a picture file, the image in the picture box, which is the default
-                    ' picture, is saved as the cover.
-                    FCB.page_picture_box.Image.Save(temp_folder_path & "\cover")
+                    ' picture, is saved as the cover, through a stream that the file layer opens.
+                    Using cover As IO.Stream = IO.File.Create(temp_folder_path & "\cover")
+                        FCB.page_picture_box.Image.Save(cover, Imaging.ImageFormat.Png)
+                    End Using
                 End If
 
                 html_layout = html_layout.Replace("{img cover}", "<img id='image' width='140px' src='cover'>")

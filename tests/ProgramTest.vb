@@ -50,19 +50,21 @@ Public MustInherit Class ProgramTest
     End Sub
 
     ''' <summary>
-    ''' Clicks the button of this text in the next message box, from a timer that ticks in the box's
-    ''' own loop, and returns the box's text.
+    ''' Clicks the button of this text in the next dialog (a message box, a folder browser), from a
+    ''' timer that ticks in the dialog's own loop, and returns the message box's text.
     ''' </summary>
     Protected Function Answering(ByVal button As String, ByVal action As Action) As String
         Dim shown As String = Nothing
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
-                For Each box As Form In Application.OpenForms
-                    If box.GetType().Name.Contains("MessageBox") Then
+                For Each dialog As Form In Application.OpenForms
+                    Dim found As Button = If(dialog.Modal, FindButton(dialog, button), Nothing)
+                    If found IsNot Nothing Then
                         timer.Stop()
-                        shown = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(box)
-                        box.Controls.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
+                        Dim text = dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                        If text IsNot Nothing Then shown = text.GetValue(dialog)
+                        found.PerformClick()
                         Exit For
                     End If
                 Next
@@ -70,7 +72,16 @@ Public MustInherit Class ProgramTest
         timer.Start()
         action()
         timer.Dispose()
+        Application.DoEvents()
         Return shown
+    End Function
+
+    Private Shared Function FindButton(ByVal parent As Control, ByVal text As String) As Button
+        For Each child As Control In parent.Controls
+            Dim found As Button = If(TypeOf child Is Button AndAlso child.Text = text, child, FindButton(child, text))
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
