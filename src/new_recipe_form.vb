@@ -359,11 +359,13 @@ Public Class new_recipe_form
                     opend_recipe_name = name_tbox.Text
                     categories_tbox.Text = subroutines.get_info("", read_result, "categories=")
                     level_cbox.Text = subroutines.get_info("", read_result, "level=")
-                    servings_nbox.Text = subroutines.get_info("", read_result, "servings=")
-                    prep_hour_nbox.Text = subroutines.get_info("", read_result, "prep_hour=")
-                    prep_min_nbox.Text = subroutines.get_info("", read_result, "prep_min=")
-                    cook_hour_nbox.Text = subroutines.get_info("", read_result, "cook_hour=")
-                    cook_min_nbox.Text = subroutines.get_info("", read_result, "cook_min=")
+                    ' The numbers are set as values: under Mono a number box's text is not read back
+                    ' into its value.
+                    servings_nbox.Value = subroutines.get_info("0", read_result, "servings=")
+                    prep_hour_nbox.Value = subroutines.get_info("0", read_result, "prep_hour=")
+                    prep_min_nbox.Value = subroutines.get_info("0", read_result, "prep_min=")
+                    cook_hour_nbox.Value = subroutines.get_info("0", read_result, "cook_hour=")
+                    cook_min_nbox.Value = subroutines.get_info("0", read_result, "cook_min=")
 
                     ingredients_rtbox.Text = subroutines.get_info("", read_result, "ingredients=")
                     directions_rtbox.Text = subroutines.get_info("", read_result, "directions=")

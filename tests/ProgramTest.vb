@@ -39,6 +39,20 @@ Public MustInherit Class ProgramTest
         Return IO.File.ReadAllText(IO.Path.Combine(folder, "Recipes", name, name & ".txt"))
     End Function
 
+    Protected Shared Function Names(ByVal window As FCB) As String()
+        Return window.Recipes_list.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
+    End Function
+
+    Protected Shared Function Item(ByVal window As FCB, ByVal recipe As String) As ListViewItem
+        Return window.Recipes_list.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = recipe)
+    End Function
+
+    Protected Sub Click(ByVal window As FCB, ByVal recipe As String)
+        window.Recipes_list.FocusedItem = Item(window, recipe)
+        Item(window, recipe).Selected = True
+        Fire(window.Recipes_list, "OnClick", EventArgs.Empty)
+    End Sub
+
     ''' <summary>Raises a control's event through its protected On... method, as a user's input does.</summary>
     Protected Shared Sub Fire(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
         target.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
@@ -50,22 +64,21 @@ Public MustInherit Class ProgramTest
     End Sub
 
     ''' <summary>
-    ''' Clicks the button of this text in the next dialog (a message box, a folder browser), from a
-    ''' timer that ticks in the dialog's own loop, and returns the message box's text.
+    ''' Clicks the button of this text in the dialogs that the action opens (a message box, a file
+    ''' or folder browser), from a timer that ticks in the dialog's own loop until the action ends,
+    ''' and returns the first message box's text.
     ''' </summary>
     Protected Function Answering(ByVal button As String, ByVal action As Action) As String
         Dim shown As String = Nothing
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
-                For Each dialog As Form In Application.OpenForms
+                For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToArray()
                     Dim found As Button = If(dialog.Modal, FindButton(dialog, button), Nothing)
                     If found IsNot Nothing Then
-                        timer.Stop()
                         Dim text = dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-                        If text IsNot Nothing Then shown = text.GetValue(dialog)
+                        If text IsNot Nothing AndAlso shown Is Nothing Then shown = text.GetValue(dialog)
                         found.PerformClick()
-                        Exit For
                     End If
                 Next
             End Sub

@@ -1,20 +1,6 @@
 Public Class RecipeListTests
     Inherits ProgramTest
 
-    Private Shared Function Names(ByVal window As FCB) As String()
-        Return window.Recipes_list.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
-    End Function
-
-    Private Shared Function Item(ByVal window As FCB, ByVal recipe As String) As ListViewItem
-        Return window.Recipes_list.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = recipe)
-    End Function
-
-    Private Sub Click(ByVal window As FCB, ByVal recipe As String)
-        window.Recipes_list.FocusedItem = Item(window, recipe)
-        Item(window, recipe).Selected = True
-        Fire(window.Recipes_list, "OnClick", EventArgs.Empty)
-    End Sub
-
     Private Sub AddThree()
         AddRecipe("Soup", "name='''Soup'''", "favorite='''True'''", "meal='''False'''", "categories='''Vegan , Dinner'''", "ingredients='''water salt'''")
         AddRecipe("Cake", "name='''Cake'''", "favorite='''False'''", "meal='''True'''", "categories='''Dessert'''", "ingredients='''flour sugar eggs'''")
