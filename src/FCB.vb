@@ -201,6 +201,8 @@ Public Class FCB
     End Sub
 
     Private Sub RestartProgram_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestartProgram_btn.Click
+        ' Closing first saves the settings in FormClosed, which Mono's Application.Restart skips.
+        Me.Close()
         Application.Restart()
     End Sub
 

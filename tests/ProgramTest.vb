@@ -101,7 +101,6 @@ Public MustInherit Class ProgramTest
         Forms.new_recipe_form = Nothing
         Forms.Rename_box = Nothing
         Forms.About_Form = Nothing
-        Forms.img_preview = Nothing
         Forms.FCB = Nothing
         Environment.CurrentDirectory = IO.Path.GetTempPath()
         IO.Directory.Delete(folder, True)
