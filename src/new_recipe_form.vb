@@ -295,22 +295,17 @@ Public Class new_recipe_form
 
         ' A picture the same size as the placeholder counts as no picture and is not written.
         If picture_box.Image.Size <> My.Resources.click_or_drop.Size Then
-            If My.Computer.FileSystem.FileExists(make_path & "\cover.jpg") = False Then
-                Using cover As Stream = File.Create(make_path & "\cover.jpg")
-                    picture_box.Image.Save(cover, Imaging.ImageFormat.Jpeg)
-                End Using
-            Else
+            If My.Computer.FileSystem.FileExists(make_path & "\cover.jpg") = True Then
                 'if file exist must overwrite in save... but <<<system.drawing.bitmap>>> dont release the file so have he clean the img from all fcb objesct b4 overwrite
 
                 FCB.ImageList.Images.Clear()
                 FCB.Recipes_list.Items.Clear()
                 ' This delete only works after both lists above have been cleared.
                 My.Computer.FileSystem.DeleteFile((make_path & "\cover.jpg"))
-                Using cover As Stream = File.Create(make_path & "\cover.jpg")
-                    picture_box.Image.Save(cover, Imaging.ImageFormat.Jpeg)
-                End Using
-
             End If
+            Using cover As Stream = File.Create(make_path & "\cover.jpg")
+                picture_box.Image.Save(cover, Imaging.ImageFormat.Jpeg)
+            End Using
 
         End If
         Return True

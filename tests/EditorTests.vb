@@ -1,25 +1,10 @@
 Public Class EditorTests
     Inherits ProgramTest
 
-    Private Function SavePicture(ByVal color As Color, ByVal path As String) As String
-        path = IO.Path.Combine(folder, path)
-        Using picture As New Bitmap(60, 40)
-            Graphics.FromImage(picture).Clear(color)
-            picture.Save(path)
-        End Using
-        Return path
-    End Function
-
     Private Shared Function Shows(ByVal window As FCB, ByVal recipe As String, ByVal color As Color) As Boolean
         Dim pixel = CType(window.ImageList.Images(recipe), Bitmap).GetPixel(50, 50)
         Return Math.Abs(pixel.R - CInt(color.R)) + Math.Abs(pixel.G - CInt(color.G)) + Math.Abs(pixel.B - CInt(color.B)) < 60
     End Function
-
-    Private Shared Sub Drop(ByVal form As new_recipe_form, ByVal data As DataObject)
-        Dim args As New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
-        Fire(form.picture_box, "OnDragEnter", args)
-        Fire(form.picture_box, "OnDragDrop", args)
-    End Sub
 
     <Fact>
     Public Sub A_new_recipe_is_written_as_get_info_reads_it_and_listed_with_its_picture()
@@ -42,7 +27,7 @@ Public Class EditorTests
         form.cook_hour_nbox.Value = 2
         form.cook_min_nbox.Value = 35
         Assert.Equal("4:15", form.time_hour_lbl.Text & ":" & form.time_min_lbl.Text)
-        Drop(form, New DataObject(DataFormats.FileDrop, {SavePicture(Color.Red, "red.png")}))
+        Drop(form.picture_box, New DataObject(DataFormats.FileDrop, {SavePicture(Color.Red, "red.png")}))
         form.ingredients_rtbox.Text = "flour" & vbLf & "apples"
         form.directions_rtbox.Text = "bake"
         form.equipment_rtbox.Text = "oven"
@@ -79,7 +64,7 @@ Public Class EditorTests
         Dim window = Start()
         window.new_recipe_tool_btn.PerformClick()
         Dim form = Forms.new_recipe_form
-        Drop(form, New DataObject("System.String", address & "blue.png"))
+        Drop(form.picture_box, New DataObject("System.String", address & "blue.png"))
         server.Stop()
         Assert.Equal(Color.Blue.ToArgb(), CType(form.picture_box.Image, Bitmap).GetPixel(5, 5).ToArgb())
     End Sub

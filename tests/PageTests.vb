@@ -85,7 +85,7 @@ Public Class PageTests
         window.lang2_btn.PerformClick()
         window.Color_Warm_btn.PerformClick()
         window.List_btn.PerformClick()
-        Fire(window, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {library}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Drop(window, New DataObject(DataFormats.FileDrop, {library}))
         window.Size = New Size(900, 600)
         window.Exit_btn.PerformClick()
 

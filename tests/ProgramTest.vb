@@ -53,6 +53,22 @@ Public MustInherit Class ProgramTest
         Fire(window.Recipes_list, "OnClick", EventArgs.Empty)
     End Sub
 
+    Protected Function SavePicture(ByVal color As Color, ByVal path As String) As String
+        path = IO.Path.Combine(folder, path)
+        Using picture As New Bitmap(60, 40)
+            Graphics.FromImage(picture).Clear(color)
+            picture.Save(path)
+        End Using
+        Return path
+    End Function
+
+    ''' <summary>Drops the data on the control, as a drag from another program does.</summary>
+    Protected Shared Sub Drop(ByVal target As Control, ByVal data As DataObject)
+        Dim args As New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
+        Fire(target, "OnDragEnter", args)
+        Fire(target, "OnDragDrop", args)
+    End Sub
+
     ''' <summary>Raises a control's event through its protected On... method, as a user's input does.</summary>
     Protected Shared Sub Fire(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
         target.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})

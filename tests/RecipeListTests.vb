@@ -10,10 +10,7 @@ Public Class RecipeListTests
     <Fact>
     Public Sub The_library_is_listed_with_its_pictures_and_counted()
         AddThree()
-        Using red As New Bitmap(20, 20)
-            Graphics.FromImage(red).Clear(Color.Red)
-            red.Save(IO.Path.Combine(folder, "Recipes", "Soup", "cover.png"))
-        End Using
+        SavePicture(Color.Red, IO.Path.Combine("Recipes", "Soup", "cover.png"))
         Dim window = Start()
         Assert.Equal({"Cake", "Soup", "Tea"}, Names(window))
         Assert.Equal(Color.Red.ToArgb(), CType(window.ImageList.Images("Soup"), Bitmap).GetPixel(50, 50).ToArgb())
@@ -31,8 +28,7 @@ Public Class RecipeListTests
         window.FolderBrowser.SelectedPath = other
         Answering("OK", Sub() window.Change_Directory_btn.PerformClick())
         Assert.Equal({"Pie"}, Names(window))
-        Dim dropped As New DataObject(DataFormats.FileDrop, {IO.Path.Combine(folder, "Third")})
-        Fire(window, "OnDragDrop", New DragEventArgs(dropped, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Drop(window, New DataObject(DataFormats.FileDrop, {IO.Path.Combine(folder, "Third")}))
         Assert.Equal({"Jam"}, Names(window))
         Assert.Equal(" 1 Recipes found.", window.Recipes_count_lbl.Text)
     End Sub
