@@ -18,9 +18,15 @@ Public Class img_preview
         Else
             y = Screen.PrimaryScreen.Bounds.Height * 0.9
         End If
+        ' The side scaled down more sets the scale of the other, so the picture keeps its shape.
+        If x / FCB.page_picture_box.Image.Width < y / FCB.page_picture_box.Image.Height Then
+            y = FCB.page_picture_box.Image.Height * x / FCB.page_picture_box.Image.Width
+        Else
+            x = FCB.page_picture_box.Image.Width * y / FCB.page_picture_box.Image.Height
+        End If
 
-        Me.Size = New Point(x, y)
-        ' The image stretches to the window, so it is distorted when only one side is capped.
+        Me.ClientSize = New Point(x, y)
+        ' The image stretches over the client area set above.
         Me.BackgroundImage = FCB.page_picture_box.Image
         Me.CenterToScreen()
         ' The fade is started from the timer, so it runs only after the form is shown at 10%

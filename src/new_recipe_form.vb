@@ -44,7 +44,7 @@ Public Class new_recipe_form
         ' Only closes started from Save skip this question; answering No keeps the form open with
         ' its edits.
         If save_and_exit = False Then
-            Dim result As MsgBoxResult = MsgBox(cancel_massage, MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, cancel_title)
+            Dim result As MsgBoxResult = MsgBox(cancel_massage, MsgBoxStyle.YesNo + MsgBoxStyle.Question, cancel_title)
             If result = MsgBoxResult.Cancel Or result = MsgBoxResult.No Then
                 e.Cancel = True 'continue editng if ok dont pressed
             End If
@@ -81,9 +81,10 @@ Public Class new_recipe_form
     Private Sub picture_box_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picture_box.Click
         Try
             If open_pic_dialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim fs As New FileStream(open_pic_dialog.FileName, FileMode.Open, FileAccess.Read)
-                picture_box.Image = Drawing.Bitmap.FromStream(fs)
-                fs.Dispose()
+                ' A copy is shown, so the picture can still be saved after the file is closed.
+                Using fs As New FileStream(open_pic_dialog.FileName, FileMode.Open, FileAccess.Read), picked As Image = Drawing.Bitmap.FromStream(fs)
+                    picture_box.Image = New Bitmap(picked)
+                End Using
                 picture_box.SizeMode = PictureBoxSizeMode.Zoom
             End If
         Catch ex As Exception
@@ -118,9 +119,9 @@ Public Class new_recipe_form
             Dim filenames As String() = e.Data.GetData(DataFormats.FileDrop)
             If IO.File.Exists(filenames(0)) Then
                 Try
-                    Dim fs As New FileStream(filenames(0), FileMode.Open, FileAccess.Read)
-                    picture_box.Image = Drawing.Bitmap.FromStream(fs)
-                    fs.Dispose()
+                    Using fs As New FileStream(filenames(0), FileMode.Open, FileAccess.Read), dropped As Image = Drawing.Bitmap.FromStream(fs)
+                        picture_box.Image = New Bitmap(dropped)
+                    End Using
                     picture_box.SizeMode = PictureBoxSizeMode.Zoom
                 Catch ex As Exception
                 End Try
@@ -162,10 +163,10 @@ Public Class new_recipe_form
                 Dim req As WebRequest = WebRequest.Create(url.Trim)
                 ' Gets the response stream.
                 Using wResponse As WebResponse = req.GetResponse()
-                    Using stream As System.IO.Stream = wResponse.GetResponseStream()
+                    Using stream As System.IO.Stream = wResponse.GetResponseStream(), downloaded As Image = Image.FromStream(stream)
                         ' Copying into a new Bitmap keeps the image usable after the response
                         ' stream is closed.
-                        img = New Bitmap(Image.FromStream(stream))
+                        img = New Bitmap(downloaded)
                     End Using
                 End Using
             End If
@@ -211,6 +212,12 @@ Public Class new_recipe_form
             MsgBox("You must add a name..", MsgBoxStyle.Exclamation)
             Return False
         End If
+        ' The name is the folder's and the file's name, so it takes no character that a file name
+        ' can't hold.
+        If name_tbox.Text.IndexOfAny("\/:*?""<>|".ToCharArray) >= 0 Then
+            MsgBox("A name can't hold any of \ / : * ? "" < > |", MsgBoxStyle.Exclamation)
+            Return False
+        End If
         'the folder txt file name is the most impodent thing so be extra-carful how to sve there anew recipe
 
         'this is when new file or renam file
@@ -235,7 +242,9 @@ Public Class new_recipe_form
                     ' The new folder is created before the old one is removed with all its
                     ' contents, so only what is written below survives a rename, including the
                     ' cover.
-                    My.Computer.FileSystem.DeleteDirectory((FCB.current_library_path & "\" & opend_recipe_name), FileIO.DeleteDirectoryOption.DeleteAllContents)
+                    ' With no recipe read (none selected, or no .txt) the old name is empty and
+                    ' that path is the library itself, so nothing is deleted.
+                    If opend_recipe_name <> "" Then My.Computer.FileSystem.DeleteDirectory((FCB.current_library_path & "\" & opend_recipe_name), FileIO.DeleteDirectoryOption.DeleteAllContents)
                     FCB.selected_recipe.name = name_tbox.Text
                 End If
             End If

@@ -109,9 +109,10 @@ Public Module subroutines
                 ' "a='''xy'''" the opening marker is at 3, config_index becomes 5 and part1 is
                 ' "a='''".
                 config_index = InStr(config_index + 1, data, "'''", CompareMethod.Text) + 2
-                ' In that example the closing marker is at 8, so config_end is 7, the zero-based
-                ' index of its first quote, and part2 is "'''".
-                config_end = InStr(config_index + 2, data, "'''", CompareMethod.Text) - 1
+                ' The search starts at the value's first character (position 6), so an empty
+                ' value finds its own closing marker. In that example the closing marker is at 8,
+                ' so config_end is 7, the zero-based index of its first quote, and part2 is "'''".
+                config_end = InStr(config_index + 1, data, "'''", CompareMethod.Text) - 1
                 part1 = data.Substring(0, config_index)
                 part2 = data.Substring(config_end, data.Length - config_end)
                 Dim FILE As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(file_name, False)
@@ -333,12 +334,11 @@ Public Module subroutines
             For Each ext_type In FCB.image_types
                 If InStrRev(LCase(img_name), ext_type) > 0 Then
                     img_full_path = file_name
-                    ' Reading through a stream that is disposed right away does not keep the
-                    ' picture file open afterwards.
-                    Dim stream As New System.IO.FileStream(file_name, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                    Dim recipe_image As Image = Image.FromStream(stream)
-                    stream.Dispose()
-                    Return recipe_image
+                    ' A copy of the picture is returned, so the file is not kept open and the
+                    ' picture still draws once its stream is closed.
+                    Using stream As New System.IO.FileStream(file_name, System.IO.FileMode.Open, System.IO.FileAccess.Read), recipe_image As Image = Image.FromStream(stream)
+                        Return New Bitmap(recipe_image)
+                    End Using
                 End If
             Next
         Next
@@ -393,7 +393,7 @@ Public Module subroutines
             ' program folder itself.
             If FCB.current_library_path = Application.StartupPath Then
                 FCB.current_library_path = "."
-            ElseIf InStr(FCB.current_library_path, Application.StartupPath) > 0 Then
+            ElseIf InStr(FCB.current_library_path, Application.StartupPath.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar) = 1 Then
                 ' A startup path of four characters or fewer is treated as ending in a backslash,
                 ' as a drive root like "C:\" does, so no separator is skipped. Example: startup
                 ' "C:\App" with selection "C:\App\Recipes" gives "Recipes".
@@ -452,6 +452,8 @@ Public Module subroutines
     Sub check_language()
         FCB.lang2_btn.Checked = False
         FCB.lang1_btn.Checked = False
+        FCB.lang3_btn.Checked = False
+        FCB.lang4_btn.Checked = False
         Select Case FCB.global_language
             Case "lang1"
                 FCB.lang1_btn.Checked = True
@@ -829,6 +831,7 @@ Public Module subroutines
         graph.Clear(Color.Transparent)
         graph.DrawImage(OriginalImage, side - ScaleWidth, side - ScaleHeight, OriginalImage.Width, OriginalImage.Height)
         graph.Dispose()
+        OriginalImage.Dispose()
 
         Return bmp
 

@@ -90,6 +90,10 @@ Public Class EditorTests
                   "ingredients='''water'''", "directions='''boil'''", "equipment='''pot'''", "nutrition='''light'''", "notes='''hot'''")
         SavePicture(Color.Blue, IO.Path.Combine("Recipes", "Soup", "cover.jpg"))
         Dim window = Start()
+        window.edit_tool_btn.PerformClick()
+        Forms.new_recipe_form.name_tbox.Text = "Stew"
+        Forms.new_recipe_form.save_btn.PerformClick()
+        Assert.True(IO.File.Exists(IO.Path.Combine(folder, "Recipes", "Soup", "cover.jpg")))
         Click(window, "Soup")
         window.edit_tool_btn.PerformClick()
         Dim form = Forms.new_recipe_form
@@ -105,7 +109,7 @@ Public Class EditorTests
         For Each kept In {"favorite='''True'''", "meal='''True'''", "prepared_count='''3'''", "last_done_date='''1/2/2026'''", "notes='''very hot'''"}
             Assert.Contains(kept, text)
         Next
-        Assert.Equal({"Broth"}, Names(window))
+        Assert.Equal({"Broth", "Stew"}, Names(window))
         Assert.True(Shows(window, "Broth", Color.Blue))
         Assert.Contains("very hot", IO.File.ReadAllText(IO.Path.Combine(folder, "temp recipe", "temp.html")))
 

@@ -38,9 +38,11 @@ Public Class PageTests
         Assert.Equal(culc_browser_height(Page()), shown.nw_resipe_html_wb.Height)
         Assert.Contains("<h1>Soup</h1>", Page())
         shown.Close()
+        window.page_picture_box.Image = New Bitmap(Screen.PrimaryScreen.Bounds.Width * 2, Screen.PrimaryScreen.Bounds.Width \ 2)
         Fire(window.page_picture_box, "OnClick", EventArgs.Empty)
         Assert.True(Forms.img_preview.Visible)
         Assert.Same(window.page_picture_box.Image, Forms.img_preview.BackgroundImage)
+        Assert.Equal(4.0, Forms.img_preview.ClientSize.Width / Forms.img_preview.ClientSize.Height, 1)
     End Sub
 
     <Fact>
@@ -81,13 +83,14 @@ Public Class PageTests
     Public Sub Language_theme_view_library_and_size_come_back_after_Exit()
         Dim library = IO.Path.Combine(folder, "Other")
         IO.Directory.CreateDirectory(IO.Path.Combine(library, "Pie"))
-        Dim window = Start()
+        Dim window = Start("theme_colors=''''''" & vbCrLf & "show_languages='''lang1,lang2'''")
         window.lang2_btn.PerformClick()
         window.Color_Warm_btn.PerformClick()
         window.List_btn.PerformClick()
         Drop(window, New DataObject(DataFormats.FileDrop, {library}))
         window.Size = New Size(900, 600)
         window.Exit_btn.PerformClick()
+        Assert.Contains("show_languages='''lang1,lang2'''", IO.File.ReadAllText("config.dll"))
 
         Forms.FCB = Nothing
         Forms.FCB.Show()
