@@ -423,11 +423,10 @@ Public Class FCB
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles KeyPress. The EventArgs parameter is cast to
-    ''' KeyPressEventArgs, and Chr(13) is Enter. The box has focus while typing, so GotFocus has
-    ''' already removed the placeholder.
+    ''' The EventArgs parameter is cast to KeyPressEventArgs, and Chr(13) is Enter. The box has
+    ''' focus while typing, so GotFocus has already removed the placeholder.
     ''' </summary>
-    Private Sub Add_category_box_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Add_category_box.KeyPress
+    Private Sub Add_category_box_KeyPress(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Add_category_box.KeyPress
         Dim a As KeyPressEventArgs = e
         If a.KeyChar = Chr(13) And (Add_category_box.Text <> "") Then
             ' Duplicates are not checked. Category_list is Sorted, so a new item is placed in
@@ -520,7 +519,7 @@ Public Class FCB
     ''' reused object. If the recipe file can't be read, only name and img change, and the flags
     ''' from the previously clicked recipe stay in place.
     ''' </summary>
-    Private Sub Recipes_list_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Recipes_list.Click
+    Private Sub Recipes_list_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Recipes_list.Click
         Dim recipe_text As String = ""
         Try
             selected_recipe.name = Recipes_list.FocusedItem.Text
@@ -743,7 +742,7 @@ Public Class FCB
     ''' Saving replaces the whole collection with the currently checked items. Items saved earlier
     ''' but now unchecked are dropped.
     ''' </summary>
-    Private Sub add_item_tool_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles save_collection_tool_btn.Click
+    Private Sub save_collection_tool_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles save_collection_tool_btn.Click
         collection_list.clear()
         For Each i In Recipes_list.CheckedItems
             collection_list.add(i.text)
@@ -758,7 +757,7 @@ Public Class FCB
         End If
     End Sub
 
-    Private Sub include_tool_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles search_type_tool_btn.Click
+    Private Sub search_type_tool_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles search_type_tool_btn.Click
         ' search_type alternates between "all" and "part", and the icon and tooltip follow it.
         If search_type = "all" Then
             search_type = "part"
@@ -784,7 +783,7 @@ Public Class FCB
         search(search_tool_tbox.Text, search_type)
     End Sub
 
-    Private Sub back_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles back_tool_btn.Click
+    Private Sub back_tool_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles back_tool_btn.Click
         go_back(True)
     End Sub
 
@@ -831,7 +830,7 @@ Public Class FCB
 
     End Sub
 
-    Private Sub watch_my_collection_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles watch_collection_btn.Click
+    Private Sub watch_collection_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles watch_collection_btn.Click
         Dim s_collection As String = ""
         For Each item In collection_list
             s_collection += item & vbCr
@@ -857,7 +856,7 @@ Public Class FCB
     ' </editor-fold>
 
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles print_tool_btn.Click
+    Private Sub print_tool_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles print_tool_btn.Click
         ' The preview prints whatever page the main browser is currently showing.
         MainWebBrowser.ShowPrintPreviewDialog()
     End Sub

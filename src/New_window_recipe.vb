@@ -1,6 +1,6 @@
 Public Class New_window_recipe
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub New_window_recipe_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The direction is copied only on load, so later changes in FCB are not followed.
         Me.RightToLeft = FCB.RightToLeft
         Me.RightToLeftLayout = FCB.RightToLeftLayout

@@ -35,7 +35,7 @@ Public Class img_preview
 
     End Sub
 
-    Private Sub img_preview_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
+    Private Sub img_preview_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
         fade_out()
 
     End Sub

@@ -113,7 +113,7 @@ Public Class new_recipe_form
 
     End Sub
 
-    Private Sub new_recipe_form_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles picture_box.DragDrop
+    Private Sub picture_box_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles picture_box.DragDrop
         ' Only the first dropped file is used.
         If img_source = "file" Then
             Dim filenames As String() = e.Data.GetData(DataFormats.FileDrop)
@@ -138,7 +138,7 @@ Public Class new_recipe_form
         End If
     End Sub
 
-    Private Sub new_recipe_form_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles picture_box.DragEnter
+    Private Sub picture_box_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles picture_box.DragEnter
         On Error Resume Next
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.Copy
