@@ -123,7 +123,7 @@ Public Class FCB
     Private Sub FCB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = My.Resources.cookbook_symbol
         Me.CenterToScreen()
-        Text = "Friendly Cook Book V1.5.2"
+        Text = "Friendly Cook Book " & program_version
         ' The settings must be loaded before the theme and the category list are applied, because
         ' both read what load_configs set.
         load_configs(config_file_name)
@@ -423,12 +423,12 @@ Public Class FCB
     End Sub
 
     ''' <summary>
-    ''' The EventArgs parameter is cast to KeyPressEventArgs, and Chr(13) is Enter. The box has
+    ''' The EventArgs parameter is cast to KeyPressEventArgs, and Cr is Enter. The box has
     ''' focus while typing, so GotFocus has already removed the placeholder.
     ''' </summary>
     Private Sub Add_category_box_KeyPress(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Add_category_box.KeyPress
         Dim a As KeyPressEventArgs = e
-        If a.KeyChar = Chr(13) And (Add_category_box.Text <> "") Then
+        If a.KeyChar = ControlChars.Cr And (Add_category_box.Text <> "") Then
             ' Duplicates are not checked. Category_list is Sorted, so a new item is placed in
             ' alphabetical order.
             Category_list.Items.Add(Add_category_box.Text)
@@ -774,7 +774,7 @@ Public Class FCB
         Dim a As KeyPressEventArgs = e
         ' Enter searches only when there is text. The search button searches even with an empty
         ' box.
-        If a.KeyChar = Chr(13) And (search_tool_tbox.Text <> "") Then
+        If a.KeyChar = ControlChars.Cr And (search_tool_tbox.Text <> "") Then
             search(search_tool_tbox.Text, search_type)
         End If
     End Sub

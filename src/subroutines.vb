@@ -138,11 +138,11 @@ Public Module subroutines
         On Error Resume Next
         Dim data As String = ""
         Dim info As String = ""
-        If read_file(data, "langs.dll") Then
+        If read_file(data, FCB.languages_file_name) Then
             With FCB
 
                 'main window
-                FCB.Text = get_language_value(get_info(info, data, "FCB.Text="), FCB.global_language) & "V1.5.2"
+                FCB.Text = get_language_value(get_info(info, data, "FCB.Text="), FCB.global_language) & FCB.program_version
                 FCB.File_btn.Text = get_language_value(get_info(info, data, "File_btn.Text="), FCB.global_language)
                 FCB.Change_Directory_btn.Text = get_language_value(get_info(info, data, "Change_Directory_btn="), FCB.global_language)
                 FCB.Import_btn.Text = get_language_value(get_info(info, data, "Import_btn.Text="), FCB.global_language)
@@ -288,7 +288,7 @@ Public Module subroutines
         On Error Resume Next
         Dim data As String = ""
         Dim info As String = ""
-        If read_file(data, "langs.dll") Then
+        If read_file(data, FCB.languages_file_name) Then
             With new_recipe_form
                 .Text = get_language_value(get_info(info, data, "nrf.Text="), FCB.global_language)
 
@@ -658,7 +658,7 @@ Public Module subroutines
         Dim recipe_cover_full_path As String = ""
         Dim temp_folder_path As String
         Dim total_min, total_hour As Integer
-        If read_file(html_layout, "layout.html") Then
+        If read_file(html_layout, FCB.page_layout_file_name) Then
 
             ' The layout file must contain these exact strings for the colour and right-to-left
             ' changes to apply.
