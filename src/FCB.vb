@@ -423,12 +423,11 @@ Public Class FCB
     End Sub
 
     ''' <summary>
-    ''' The EventArgs parameter is cast to KeyPressEventArgs, and Cr is Enter. The box has
-    ''' focus while typing, so GotFocus has already removed the placeholder.
+    ''' ControlChars.Cr is Enter. The box has focus while typing, so GotFocus has already
+    ''' removed the placeholder.
     ''' </summary>
-    Private Sub Add_category_box_KeyPress(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Add_category_box.KeyPress
-        Dim a As KeyPressEventArgs = e
-        If a.KeyChar = ControlChars.Cr And (Add_category_box.Text <> "") Then
+    Private Sub Add_category_box_KeyPress(ByVal sender As System.Object, ByVal e As KeyPressEventArgs) Handles Add_category_box.KeyPress
+        If e.KeyChar = ControlChars.Cr And (Add_category_box.Text <> "") Then
             ' Duplicates are not checked. Category_list is Sorted, so a new item is placed in
             ' alphabetical order.
             Category_list.Items.Add(Add_category_box.Text)
@@ -770,11 +769,10 @@ Public Class FCB
         End If
 
     End Sub
-    Private Sub search_tool_tbox_KeyPress(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles search_tool_tbox.KeyPress
-        Dim a As KeyPressEventArgs = e
+    Private Sub search_tool_tbox_KeyPress(ByVal sender As System.Object, ByVal e As KeyPressEventArgs) Handles search_tool_tbox.KeyPress
         ' Enter searches only when there is text. The search button searches even with an empty
         ' box.
-        If a.KeyChar = ControlChars.Cr And (search_tool_tbox.Text <> "") Then
+        If e.KeyChar = ControlChars.Cr And (search_tool_tbox.Text <> "") Then
             search(search_tool_tbox.Text, search_type)
         End If
     End Sub

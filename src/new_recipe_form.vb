@@ -244,7 +244,7 @@ Public Class new_recipe_form
                     ' cover.
                     ' With no recipe read (none selected, or no .txt) the old name is empty and
                     ' that path is the library itself, so nothing is deleted.
-                    If opend_recipe_name <> "" Then My.Computer.FileSystem.DeleteDirectory((FCB.current_library_path & "\" & opend_recipe_name), FileIO.DeleteDirectoryOption.DeleteAllContents)
+                    If opend_recipe_name <> "" Then My.Computer.FileSystem.DeleteDirectory(FCB.current_library_path & "\" & opend_recipe_name, FileIO.DeleteDirectoryOption.DeleteAllContents)
                     FCB.selected_recipe.name = name_tbox.Text
                 End If
             End If
@@ -310,7 +310,7 @@ Public Class new_recipe_form
                 FCB.ImageList.Images.Clear()
                 FCB.Recipes_list.Items.Clear()
                 ' This delete only works after both lists above have been cleared.
-                My.Computer.FileSystem.DeleteFile((make_path & "\cover.jpg"))
+                My.Computer.FileSystem.DeleteFile(make_path & "\cover.jpg")
             End If
             Using cover As Stream = File.Create(make_path & "\cover.jpg")
                 picture_box.Image.Save(cover, Imaging.ImageFormat.Jpeg)
@@ -379,8 +379,7 @@ Public Class new_recipe_form
 
                 End If
             End If
-            Dim result_temp As String = ""
-            picture_box.Image = New System.Drawing.Bitmap(subroutines.add_any_pictue_recipe(FCB.selected_recipe.name, result_temp))
+            picture_box.Image = New System.Drawing.Bitmap(subroutines.add_any_pictue_recipe(FCB.selected_recipe.name))
             picture_box.SizeMode = PictureBoxSizeMode.Zoom
 
         End If

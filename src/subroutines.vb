@@ -125,7 +125,6 @@ Public Module subroutines
                 FILE.Write(config_name & "'''" & config_value & "'''")
                 FILE.Close()
             End If
-            config_index = InStr(config_index + 1, data, "'", CompareMethod.Text)
         Else
             ' A missing file is created holding only this entry.
             Dim FILE As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(file_name, False)
@@ -557,7 +556,6 @@ Public Module subroutines
             Dim status As String = ""
             Dim recipes_count As Integer = 0
             Dim recipe_name As String
-            Dim img_name As String
             FCB.ImageList.Images.Clear()
             FCB.Recipes_list.Items.Clear()
             FCB.ImageList.Images.Add("no image", My.Resources.food5)
@@ -570,12 +568,11 @@ Public Module subroutines
                     ' and also inside longer names, or when the flag's value contains "true". If
                     ' field_name= is absent from the file, the flag defaults to "False".
                     If InStr(catogory_list, field_name, CompareMethod.Text) > 0 Or InStr(status, "true", CompareMethod.Text) Then
-                        img_name = recipe_name
-                        FCB.ImageList.Images.Add(img_name, add_any_pictue_recipe(img_name))
+                        FCB.ImageList.Images.Add(recipe_name, add_any_pictue_recipe(recipe_name))
                         recipes_count += 1
                         ' The key index equals the count because index 0 holds the placeholder
                         ' image.
-                        FCB.Recipes_list.Items.Add(img_name, FCB.ImageList.Images.Keys(recipes_count))
+                        FCB.Recipes_list.Items.Add(recipe_name, FCB.ImageList.Images.Keys(recipes_count))
                     End If
                 End If
             Next
@@ -728,7 +725,7 @@ Public Module subroutines
                 html_layout = html_layout.Replace("{preparation}", time_string)
                 'prepared count
                 FCB.page_prepared_num_lbl.Text = get_info("0", recipe_txt_data, "prepared_count=")
-                html_layout = html_layout.Replace("{Prepared}", (FCB.header_prepared & ": " & FCB.page_prepared_num_lbl.Text))
+                html_layout = html_layout.Replace("{Prepared}", FCB.header_prepared & ": " & FCB.page_prepared_num_lbl.Text)
                 'last prep date
                 FCB.selected_recipe.last_prep_date = get_info("-", recipe_txt_data, "last_done_date=")
                 html_layout = html_layout.Replace("{Last made}", FCB.header_lastmade & ": " & FCB.selected_recipe.last_prep_date)
@@ -814,8 +811,6 @@ Public Module subroutines
         Dim OriginalImage As Image
         ' Only a file named cover.jpg is used here, unlike in add_any_pictue_recipe.
         OriginalImage = Image.FromFile(FCB.current_library_path & "\" & source & "\cover.jpg")
-        Dim ResizeWidth As Integer
-        Dim ResizeHeight As Integer
         Dim side As Integer = Math.Max(OriginalImage.Width, OriginalImage.Height)
         Dim bmp As New Bitmap(side, side)
         Dim graph As Graphics = Graphics.FromImage(bmp)
