@@ -350,16 +350,16 @@ Public Module subroutines
         On Error Resume Next
         Dim recipes_count As Integer = 0
         Dim recipe_images_count As Integer = 0
-        Dim img_name As String
+        Dim recipe_name As String
         FCB.ImageList.Images.Clear()
         FCB.Recipes_list.Items.Clear()
         ' Index 0 always holds the placeholder, so the n-th recipe's image sits at index n. That
         ' is why the key is read after the counter is raised.
         FCB.ImageList.Images.Add("no image", My.Resources.food5)
         'calc recipes count
-        For Each recipe_name As String In My.Computer.FileSystem.GetDirectories(FCB.current_library_path)
+        For Each directory_name As String In My.Computer.FileSystem.GetDirectories(FCB.current_library_path)
             ' Every subfolder of the library path counts as a recipe.
-            If recipe_name <> Nothing Then
+            If directory_name <> Nothing Then
                 recipes_count += 1
             End If
         Next
@@ -368,13 +368,13 @@ Public Module subroutines
         FCB.Recipes_count_lbl.Visible = False
         'loading recipes
         If recipes_count <> 0 Then
-            For Each recipe_name As String In My.Computer.FileSystem.GetDirectories(FCB.current_library_path)
+            For Each directory_name As String In My.Computer.FileSystem.GetDirectories(FCB.current_library_path)
                 ' The folder name is the recipe name, used as both the image key and the list
                 ' text.
-                img_name = recipe_name.Substring(InStrRev(recipe_name, IO.Path.DirectorySeparatorChar))
-                FCB.ImageList.Images.Add(img_name, add_any_pictue_recipe(img_name))
+                recipe_name = directory_name.Substring(InStrRev(directory_name, IO.Path.DirectorySeparatorChar))
+                FCB.ImageList.Images.Add(recipe_name, add_any_pictue_recipe(recipe_name))
                 recipe_images_count += 1
-                FCB.Recipes_list.Items.Add(img_name, FCB.ImageList.Images.Keys(recipe_images_count))
+                FCB.Recipes_list.Items.Add(recipe_name, FCB.ImageList.Images.Keys(recipe_images_count))
             Next
         End If
 
@@ -583,7 +583,7 @@ Public Module subroutines
     End Sub
 
     Sub search(ByVal names As String, ByVal search_type As String)
-        Dim N() As String = names.Split(New Char() {" "}, StringSplitOptions.RemoveEmptyEntries)
+        Dim words() As String = names.Split(New Char() {" "}, StringSplitOptions.RemoveEmptyEntries)
         Dim text_data As String = ""
         Dim recipes_list As New List(Of String)
         Dim recipes_count As Integer = 0
@@ -599,22 +599,22 @@ Public Module subroutines
             If read_file(text_data, FCB.current_library_path & "\" & recipe_name & "\" & recipe_name & ".txt") Then
                 Dim i As Integer = 0
                 If search_type = "all" Then
-                    For Each item In N
+                    For Each item In words
                         ' Matching is case-sensitive and runs over the whole recipe file, key
                         ' names included.
                         If InStr(text_data, item, CompareMethod.Binary) > 0 Then
                             i += 1
                         End If
                     Next
-                    ' An empty or blank query leaves N empty, so "all" keeps every recipe while
+                    ' An empty or blank query leaves no words, so "all" keeps every recipe while
                     ' the other mode keeps none.
-                    If i = N.Length Then
+                    If i = words.Length Then
                         FCB.ImageList.Images.Add(recipe_name, add_any_pictue_recipe(recipe_name))
                         recipes_count += 1
                         FCB.Recipes_list.Items.Add(recipe_name, FCB.ImageList.Images.Keys(recipes_count))
                     End If
                 Else
-                    For Each item In N
+                    For Each item In words
                         If InStr(text_data, item, CompareMethod.Binary) > 0 Then
                             FCB.ImageList.Images.Add(recipe_name, add_any_pictue_recipe(recipe_name))
                             recipes_count += 1
