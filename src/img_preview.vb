@@ -25,7 +25,7 @@ Public Class img_preview
             x = FCB.page_picture_box.Image.Width * y / FCB.page_picture_box.Image.Height
         End If
 
-        Me.ClientSize = New Point(x, y)
+        Me.ClientSize = New Size(x, y)
         ' The image stretches over the client area set above.
         Me.BackgroundImage = FCB.page_picture_box.Image
         Me.CenterToScreen()
